@@ -538,6 +538,7 @@ Public Class Form1
                 ' Form3 is shown first and filled afterwards; the whole file goes into the text
                 ' box at once.
                 Form3.TextBox1.Text = readfile.ReadToEnd()
+                readfile.Close()
             Else
                 Dim nofile = MsgBox("No server.cfg file was found. Would you like to create on?", MsgBoxStyle.YesNo, "No server.cfg Found")
                 If nofile = MsgBoxResult.Yes Then
@@ -572,6 +573,7 @@ Public Class Form1
                     Dim readfile As New StreamReader(path & gamepath & filestring)
                     Form3.Show()
                     Form3.TextBox1.Text = readfile.ReadToEnd()
+                    readfile.Close()
                 Else
                     Dim nofile = MsgBox("No server.cfg file was found. Would you like to create on?", MsgBoxStyle.YesNo, "No server.cfg Found")
                     If nofile = MsgBoxResult.Yes Then
@@ -597,6 +599,7 @@ Public Class Form1
                         Dim readfile As New StreamReader(path & gamepath & filestring)
                         Form3.Show()
                         Form3.TextBox1.Text = readfile.ReadToEnd()
+                        readfile.Close()
                     Else
                         Dim nofile = MsgBox("No server.cfg file was found. Would you like to create on?", MsgBoxStyle.YesNo, "No server.cfg Found")
                         If nofile = MsgBoxResult.Yes Then
@@ -622,6 +625,7 @@ Public Class Form1
                             Dim readfile As New StreamReader(path & gamepath & filestring)
                             Form3.Show()
                             Form3.TextBox1.Text = readfile.ReadToEnd()
+                            readfile.Close()
                         Else
                             Dim nofile = MsgBox("No server.cfg file was found. Would you like to create on?", MsgBoxStyle.YesNo, "No server.cfg Found")
                             If nofile = MsgBoxResult.Yes Then
@@ -647,6 +651,7 @@ Public Class Form1
                                 Dim readfile As New StreamReader(path & gamepath & filestring)
                                 Form3.Show()
                                 Form3.TextBox1.Text = readfile.ReadToEnd()
+                                readfile.Close()
                             Else
                                 Dim nofile = MsgBox("No server.cfg file was found. Would you like to create on?", MsgBoxStyle.YesNo, "No server.cfg Found")
                                 If nofile = MsgBoxResult.Yes Then
@@ -672,6 +677,7 @@ Public Class Form1
                                     Dim readfile As New StreamReader(path & gamepath & filestring)
                                     Form3.Show()
                                     Form3.TextBox1.Text = readfile.ReadToEnd()
+                                    readfile.Close()
                                 Else
                                     Dim nofile = MsgBox("No server.cfg file was found. Would you like to create on?", MsgBoxStyle.YesNo, "No server.cfg Found")
                                     If nofile = MsgBoxResult.Yes Then
@@ -697,6 +703,7 @@ Public Class Form1
                                         Dim readfile As New StreamReader(path & gamepath & filestring)
                                         Form3.Show()
                                         Form3.TextBox1.Text = readfile.ReadToEnd()
+                                        readfile.Close()
                                     Else
                                         Dim nofile = MsgBox("No server.cfg file was found. Would you like to create on?", MsgBoxStyle.YesNo, "No server.cfg Found")
                                         If nofile = MsgBoxResult.Yes Then
@@ -725,6 +732,7 @@ Public Class Form1
                                             Dim readfile As New StreamReader(path & gamepath & filestring)
                                             Form4.Show()
                                             Form4.TextBox1.Text = readfile.ReadToEnd()
+                                            readfile.Close()
                                         Else
                                             Dim nofile = MsgBox("No settings_default.scr file was found. Would you like to create on?", MsgBoxStyle.YesNo, "No settings_default.scr Found")
                                             If nofile = MsgBoxResult.Yes Then
@@ -752,6 +760,7 @@ Public Class Form1
                                                 Dim readfile As New StreamReader(path & gamepath & filestring)
                                                 Form4.Show()
                                                 Form4.TextBox1.Text = readfile.ReadToEnd()
+                                                readfile.Close()
                                             Else
                                                 Dim nofile = MsgBox("No settings_default.scr file was found. Would you like to create on?", MsgBoxStyle.YesNo, "No settings_default.scr Found")
                                                 If nofile = MsgBoxResult.Yes Then
@@ -780,6 +789,7 @@ Public Class Form1
                                                     Dim readfile As New StreamReader(path & gamepath & filestring)
                                                     Form3.Show()
                                                     Form3.TextBox1.Text = readfile.ReadToEnd()
+                                                    readfile.Close()
                                                 Else
                                                     Dim nofile = MsgBox("No server.cfg file was found. Would you like to create on?", MsgBoxStyle.YesNo, "No server.cfg Found")
                                                     If nofile = MsgBoxResult.Yes Then
@@ -807,6 +817,7 @@ Public Class Form1
                                                         Dim readfile As New StreamReader(path & gamepath & filestring)
                                                         Form4.Show()
                                                         Form4.TextBox1.Text = readfile.ReadToEnd()
+                                                        readfile.Close()
                                                     Else
                                                         Dim nofile = MsgBox("No settings_default.scr file was found. Would you like to create on?", MsgBoxStyle.YesNo, "No settings_default.scr Found")
                                                         If nofile = MsgBoxResult.Yes Then
@@ -855,6 +866,7 @@ Public Class Form1
                 Dim readfile As New StreamReader(path & gamepath & filestring)
                 Form2.Show()
                 Form2.TextBox1.Text = readfile.ReadToEnd()
+                readfile.Close()
             Else
                 Dim nofile = MsgBox("No motd file was found. Would you like to create one?", MsgBoxStyle.YesNo, "No motd Found")
                 If nofile = MsgBoxResult.Yes Then
@@ -884,6 +896,7 @@ Public Class Form1
                     Dim readfile As New StreamReader(path & gamepath & filestring)
                     Form2.Show()
                     Form2.TextBox1.Text = readfile.ReadToEnd()
+                    readfile.Close()
                 Else
                     Dim nofile = MsgBox("No motd file was found. Would you like to create one?", MsgBoxStyle.YesNo, "No motd Found")
                     If nofile = MsgBoxResult.Yes Then
@@ -909,6 +922,7 @@ Public Class Form1
                         Dim readfile As New StreamReader(path & gamepath & filestring)
                         Form2.Show()
                         Form2.TextBox1.Text = readfile.ReadToEnd()
+                        readfile.Close()
                     Else
                         Dim nofile = MsgBox("No motd file was found. Would you like to create one?", MsgBoxStyle.YesNo, "No motd Found")
                         If nofile = MsgBoxResult.Yes Then
@@ -940,6 +954,7 @@ Public Class Form1
                                 Dim readfile As New StreamReader(path & gamepath & filestring)
                                 Form2.Show()
                                 Form2.TextBox1.Text = readfile.ReadToEnd()
+                                readfile.Close()
                             Else
                                 Dim nofile = MsgBox("No motd file was found. Would you like to create one?", MsgBoxStyle.YesNo, "No motd Found")
                                 If nofile = MsgBoxResult.Yes Then
@@ -972,6 +987,7 @@ Public Class Form1
                                         Dim readfile As New StreamReader(path & gamepath & filestring)
                                         Form2.Show()
                                         Form2.TextBox1.Text = readfile.ReadToEnd()
+                                        readfile.Close()
                                     Else
                                         Dim nofile = MsgBox("No motd file was found. Would you like to create one?", MsgBoxStyle.YesNo, "No motd Found")
                                         If nofile = MsgBoxResult.Yes Then
@@ -997,6 +1013,7 @@ Public Class Form1
                                             Dim readfile As New StreamReader(path & gamepath & filestring)
                                             Form2.Show()
                                             Form2.TextBox1.Text = readfile.ReadToEnd()
+                                            readfile.Close()
                                         Else
                                             Dim nofile = MsgBox("No motd file was found. Would you like to create one?", MsgBoxStyle.YesNo, "No motd Found")
                                             If nofile = MsgBoxResult.Yes Then
@@ -1022,6 +1039,7 @@ Public Class Form1
                                                 Dim readfile As New StreamReader(path & gamepath & filestring)
                                                 Form2.Show()
                                                 Form2.TextBox1.Text = readfile.ReadToEnd()
+                                                readfile.Close()
                                             Else
                                                 Dim nofile = MsgBox("No motd file was found. Would you like to create one?", MsgBoxStyle.YesNo, "No motd Found")
                                                 If nofile = MsgBoxResult.Yes Then
@@ -1047,6 +1065,7 @@ Public Class Form1
                                                     Dim readfile As New StreamReader(path & gamepath & filestring)
                                                     Form2.Show()
                                                     Form2.TextBox1.Text = readfile.ReadToEnd()
+                                                    readfile.Close()
                                                 Else
                                                     Dim nofile = MsgBox("No motd file was found. Would you like to create one?", MsgBoxStyle.YesNo, "No motd Found")
                                                     If nofile = MsgBoxResult.Yes Then
@@ -1072,6 +1091,7 @@ Public Class Form1
                                                         Dim readfile As New StreamReader(path & gamepath & filestring)
                                                         Form2.Show()
                                                         Form2.TextBox1.Text = readfile.ReadToEnd()
+                                                        readfile.Close()
                                                     Else
                                                         Dim nofile = MsgBox("No motd file was found. Would you like to create one?", MsgBoxStyle.YesNo, "No motd Found")
                                                         If nofile = MsgBoxResult.Yes Then
@@ -1137,6 +1157,7 @@ Public Class Form1
                 Dim readfile As New StreamReader(path & gamepath & filestring)
                 Form5.Show()
                 Form5.TextBox1.Text = readfile.ReadToEnd()
+                readfile.Close()
             Else
                 Dim nofile = MsgBox("No mapcycle file was found. Would you like to create one?", MsgBoxStyle.YesNo, "No mapcycle Found")
                 If nofile = MsgBoxResult.Yes Then
@@ -1166,6 +1187,7 @@ Public Class Form1
                     Dim readfile As New StreamReader(path & gamepath & filestring)
                     Form5.Show()
                     Form5.TextBox1.Text = readfile.ReadToEnd()
+                    readfile.Close()
                 Else
                     Dim nofile = MsgBox("No mapcycle file was found. Would you like to create one?", MsgBoxStyle.YesNo, "No mapcycle Found")
                     If nofile = MsgBoxResult.Yes Then
@@ -1191,6 +1213,7 @@ Public Class Form1
                         Dim readfile As New StreamReader(path & gamepath & filestring)
                         Form5.Show()
                         Form5.TextBox1.Text = readfile.ReadToEnd()
+                        readfile.Close()
                     Else
                         Dim nofile = MsgBox("No mapcycle file was found. Would you like to create one?", MsgBoxStyle.YesNo, "No mapcycle Found")
                         If nofile = MsgBoxResult.Yes Then
@@ -1222,6 +1245,7 @@ Public Class Form1
                                 Dim readfile As New StreamReader(path & gamepath & filestring)
                                 Form5.Show()
                                 Form5.TextBox1.Text = readfile.ReadToEnd()
+                                readfile.Close()
                             Else
                                 Dim nofile = MsgBox("No mapcycle file was found. Would you like to create one?", MsgBoxStyle.YesNo, "No mapcycle Found")
                                 If nofile = MsgBoxResult.Yes Then
@@ -1247,6 +1271,7 @@ Public Class Form1
                                     Dim readfile As New StreamReader(path & gamepath & filestring)
                                     Form5.Show()
                                     Form5.TextBox1.Text = readfile.ReadToEnd()
+                                    readfile.Close()
                                 Else
                                     Dim nofile = MsgBox("No mapcycle file was found. Would you like to create one?", MsgBoxStyle.YesNo, "No mapcycle Found")
                                     If nofile = MsgBoxResult.Yes Then
@@ -1272,6 +1297,7 @@ Public Class Form1
                                         Dim readfile As New StreamReader(path & gamepath & filestring)
                                         Form5.Show()
                                         Form5.TextBox1.Text = readfile.ReadToEnd()
+                                        readfile.Close()
                                     Else
                                         Dim nofile = MsgBox("No mapcycle file was found. Would you like to create one?", MsgBoxStyle.YesNo, "No mapcycle Found")
                                         If nofile = MsgBoxResult.Yes Then
@@ -1297,6 +1323,7 @@ Public Class Form1
                                             Dim readfile As New StreamReader(path & gamepath & filestring)
                                             Form5.Show()
                                             Form5.TextBox1.Text = readfile.ReadToEnd()
+                                            readfile.Close()
                                         Else
                                             Dim nofile = MsgBox("No mapcycle file was found. Would you like to create one?", MsgBoxStyle.YesNo, "No mapcycle Found")
                                             If nofile = MsgBoxResult.Yes Then
@@ -1322,6 +1349,7 @@ Public Class Form1
                                                 Dim readfile As New StreamReader(path & gamepath & filestring)
                                                 Form5.Show()
                                                 Form5.TextBox1.Text = readfile.ReadToEnd()
+                                                readfile.Close()
                                             Else
                                                 Dim nofile = MsgBox("No mapcycle file was found. Would you like to create one?", MsgBoxStyle.YesNo, "No mapcycle Found")
                                                 If nofile = MsgBoxResult.Yes Then
@@ -1347,6 +1375,7 @@ Public Class Form1
                                                     Dim readfile As New StreamReader(path & gamepath & filestring)
                                                     Form5.Show()
                                                     Form5.TextBox1.Text = readfile.ReadToEnd()
+                                                    readfile.Close()
                                                 Else
                                                     Dim nofile = MsgBox("No mapcycle file was found. Would you like to create one?", MsgBoxStyle.YesNo, "No mapcycle Found")
                                                     If nofile = MsgBoxResult.Yes Then
@@ -1372,6 +1401,7 @@ Public Class Form1
                                                         Dim readfile As New StreamReader(path & gamepath & filestring)
                                                         Form5.Show()
                                                         Form5.TextBox1.Text = readfile.ReadToEnd()
+                                                        readfile.Close()
                                                     Else
                                                         Dim nofile = MsgBox("No mapcycle file was found. Would you like to create one?", MsgBoxStyle.YesNo, "No mapcycle Found")
                                                         If nofile = MsgBoxResult.Yes Then
@@ -1424,7 +1454,7 @@ Public Class Form1
         End If
     End Sub
 
-    Private Sub HowToUseToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub HowToUseToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles HowToUseToolStripMenuItem.Click
         Dim tutorial As String
         tutorial = "http://project.example/tutorial/"
         System.Diagnostics.Process.Start(tutorial)
