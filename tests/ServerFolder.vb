@@ -90,7 +90,6 @@ Public NotInheritable Class ServerFolder
         For Each window In Application.OpenForms.Cast(Of Form)().ToList()
             window.Dispose()
         Next
-        Main.Dispose()
         Directory.SetCurrentDirectory(before)
         Directory.Delete(Root, True)
     End Sub
