@@ -1,12 +1,14 @@
 ''' <summary>The three edit buttons open a game's file in its editor window, and Save writes it back.</summary>
 Public Class EditorTests
 
-    <Fact>
-    Public Sub EditServerConfigShowsTheFileAndSaveWritesItBack()
+    <Theory>
+    <InlineData("Team Fortress 2", "orangebox/tf")>
+    <InlineData("Age Of Chivalry", "orangebox/ageofchivalry")>
+    Public Sub EditServerConfigShowsTheFileAndSaveWritesItBack(ByVal game As String, ByVal gameFolder As String)
         Using folder As New ServerFolder()
-            Dim cfg = folder.PathOf("orangebox/tf/cfg/server.cfg")
+            Dim cfg = folder.PathOf(gameFolder & "/cfg/server.cfg")
             File.WriteAllText(cfg, "hostname old")
-            folder.Choose("Team Fortress 2")
+            folder.Choose(game)
             Assert.Empty(ServerFolder.Answer(Sub() folder.Main.editservercfg.PerformClick()))
             Dim editor = MSS.My.Forms.Form3
             Assert.True(editor.Visible)
@@ -17,11 +19,13 @@ Public Class EditorTests
         End Using
     End Sub
 
-    <Fact>
-    Public Sub EditMapCycleCreatesTheMissingFileOnlyWhenAnsweredYes()
+    <Theory>
+    <InlineData("Team Fortress 2", "orangebox/tf")>
+    <InlineData("Age Of Chivalry", "orangebox/ageofchivalry")>
+    Public Sub EditMapCycleCreatesTheMissingFileOnlyWhenAnsweredYesAndReopensIt(ByVal game As String, ByVal gameFolder As String)
         Using folder As New ServerFolder()
-            Dim cycle = folder.PathOf("orangebox/tf/mapcycle.txt")
-            folder.Choose("Team Fortress 2")
+            Dim cycle = folder.PathOf(gameFolder & "/mapcycle.txt")
+            folder.Choose(game)
             Dim shown = ServerFolder.Answer(Sub() folder.Main.editmaplist.PerformClick(), DialogResult.No)
             Assert.Equal(New String() {"No mapcycle file was found. Would you like to create one?", "Your server will not have a mapcycle!"}, shown)
             Assert.False(File.Exists(cycle))
@@ -32,6 +36,11 @@ Public Class EditorTests
             MSS.My.Forms.Form5.TextBox1.Text = "ctf_2fort"
             MSS.My.Forms.Form5.save.PerformClick()
             Assert.Equal("ctf_2fort", File.ReadAllText(cycle))
+            Assert.Empty(ServerFolder.Answer(Sub() folder.Main.editmaplist.PerformClick()))
+            Assert.Equal("ctf_2fort", MSS.My.Forms.Form5.TextBox1.Text)
+            MSS.My.Forms.Form5.TextBox1.Text = "cp_dustbowl"
+            MSS.My.Forms.Form5.save.PerformClick()
+            Assert.Equal("cp_dustbowl", File.ReadAllText(cycle))
         End Using
     End Sub
 
@@ -52,12 +61,14 @@ Public Class EditorTests
         End Using
     End Sub
 
-    <Fact>
-    Public Sub EditMotdSavesThroughForm2AndGarrysModOnlyShowsANotice()
+    <Theory>
+    <InlineData("Team Fortress 2", "orangebox/tf")>
+    <InlineData("Age Of Chivalry", "orangebox/ageofchivalry")>
+    Public Sub EditMotdSavesThroughForm2AndGarrysModOnlyShowsANotice(ByVal game As String, ByVal gameFolder As String)
         Using folder As New ServerFolder()
-            Dim motd = folder.PathOf("orangebox/tf/motd.txt")
+            Dim motd = folder.PathOf(gameFolder & "/motd.txt")
             File.WriteAllText(motd, "<p>old</p>")
-            folder.Choose("Team Fortress 2")
+            folder.Choose(game)
             Assert.Empty(ServerFolder.Answer(Sub() folder.Main.editmotd.PerformClick()))
             Assert.Equal("<p>old</p>", MSS.My.Forms.Form2.TextBox1.Text)
             MSS.My.Forms.Form2.TextBox1.Text = "<p>new</p>"
