@@ -543,16 +543,15 @@ Public Class Form1
                 Dim nofile = MsgBox("No server.cfg file was found. Would you like to create on?", MsgBoxStyle.YesNo, "No server.cfg Found")
                 If nofile = MsgBoxResult.Yes Then
                     Form3.Show()
-                    ' The placeholder is set before it is read back on the next line, so the new
+                    ' The placeholder is set before it is read back below, so the new
                     ' file holds exactly this text.
                     Form3.TextBox1.Text = "< Etnter Server settings and svars>"
-                    Dim writefile As String = Form3.TextBox1.Text
                     ' Writes the file to disk right away, before the user edits anything. False
                     ' means overwrite, and Encoding.Default is the system ANSI code page.
                     ' StreamWriter throws DirectoryNotFoundException if the cfg folder does not
                     ' exist.
                     Dim fso As New System.IO.StreamWriter(path & gamepath & filestring, False, System.Text.Encoding.Default)
-                    fso.Write(writefile)
+                    fso.Write(Form3.TextBox1.Text)
                     fso.Close()
                 Else
                     ' Choosing No creates nothing and leaves the folder as it was.
@@ -579,9 +578,8 @@ Public Class Form1
                     If nofile = MsgBoxResult.Yes Then
                         Form3.Show()
                         Form3.TextBox1.Text = "< Etnter Server settings and svars>"
-                        Dim writefile As String = Form3.TextBox1.Text
                         Dim fso As New System.IO.StreamWriter(path & gamepath & filestring, False, System.Text.Encoding.Default)
-                        fso.Write(writefile)
+                        fso.Write(Form3.TextBox1.Text)
                         fso.Close()
                     Else
                         MsgBox("Your server will not have a server.cfg and may not run!", MsgBoxStyle.OkOnly, "No server.cfg")
@@ -605,9 +603,8 @@ Public Class Form1
                         If nofile = MsgBoxResult.Yes Then
                             Form3.Show()
                             Form3.TextBox1.Text = "< Etnter Server settings and svars>"
-                            Dim writefile As String = Form3.TextBox1.Text
                             Dim fso As New System.IO.StreamWriter(path & gamepath & filestring, False, System.Text.Encoding.Default)
-                            fso.Write(writefile)
+                            fso.Write(Form3.TextBox1.Text)
                             fso.Close()
                         Else
                             MsgBox("Your server will not have a server.cfg and may not run!", MsgBoxStyle.OkOnly, "No server.cfg")
@@ -631,9 +628,8 @@ Public Class Form1
                             If nofile = MsgBoxResult.Yes Then
                                 Form3.Show()
                                 Form3.TextBox1.Text = "< Etnter Server settings and svars>"
-                                Dim writefile As String = Form3.TextBox1.Text
                                 Dim fso As New System.IO.StreamWriter(path & gamepath & filestring, False, System.Text.Encoding.Default)
-                                fso.Write(writefile)
+                                fso.Write(Form3.TextBox1.Text)
                                 fso.Close()
                             Else
                                 MsgBox("Your server will not have a server.cfg and may not run!", MsgBoxStyle.OkOnly, "No server.cfg")
@@ -657,9 +653,8 @@ Public Class Form1
                                 If nofile = MsgBoxResult.Yes Then
                                     Form3.Show()
                                     Form3.TextBox1.Text = "< Etnter Server settings and svars>"
-                                    Dim writefile As String = Form3.TextBox1.Text
                                     Dim fso As New System.IO.StreamWriter(path & gamepath & filestring, False, System.Text.Encoding.Default)
-                                    fso.Write(writefile)
+                                    fso.Write(Form3.TextBox1.Text)
                                     fso.Close()
                                 Else
                                     MsgBox("Your server will not have a server.cfg and may not run!", MsgBoxStyle.OkOnly, "No server.cfg")
@@ -683,9 +678,8 @@ Public Class Form1
                                     If nofile = MsgBoxResult.Yes Then
                                         Form3.Show()
                                         Form3.TextBox1.Text = "< Etnter Server settings and svars>"
-                                        Dim writefile As String = Form3.TextBox1.Text
                                         Dim fso As New System.IO.StreamWriter(path & gamepath & filestring, False, System.Text.Encoding.Default)
-                                        fso.Write(writefile)
+                                        fso.Write(Form3.TextBox1.Text)
                                         fso.Close()
                                     Else
                                         MsgBox("Your server will not have a server.cfg and may not run!", MsgBoxStyle.OkOnly, "No server.cfg")
@@ -709,9 +703,8 @@ Public Class Form1
                                         If nofile = MsgBoxResult.Yes Then
                                             Form3.Show()
                                             Form3.TextBox1.Text = "< Etnter Server settings and svars>"
-                                            Dim writefile As String = Form3.TextBox1.Text
                                             Dim fso As New System.IO.StreamWriter(path & gamepath & filestring, False, System.Text.Encoding.Default)
-                                            fso.Write(writefile)
+                                            fso.Write(Form3.TextBox1.Text)
                                             fso.Close()
                                         Else
                                             MsgBox("Your server will not have a server.cfg and may not run!", MsgBoxStyle.OkOnly, "No server.cfg")
@@ -738,9 +731,8 @@ Public Class Form1
                                             If nofile = MsgBoxResult.Yes Then
                                                 Form4.Show()
                                                 Form4.TextBox1.Text = "< Etnter Server settings and svars>"
-                                                Dim writefile As String = Form4.TextBox1.Text
                                                 Dim fso As New System.IO.StreamWriter(path & gamepath & filestring, False, System.Text.Encoding.Default)
-                                                fso.Write(writefile)
+                                                fso.Write(Form4.TextBox1.Text)
                                                 fso.Close()
                                             Else
                                                 MsgBox("Your server will not have a settings_default.scr and may not run!", MsgBoxStyle.OkOnly, "No settings_default.scr")
@@ -766,9 +758,8 @@ Public Class Form1
                                                 If nofile = MsgBoxResult.Yes Then
                                                     Form4.Show()
                                                     Form4.TextBox1.Text = "< Etnter Server settings and svars>"
-                                                    Dim writefile As String = Form4.TextBox1.Text
                                                     Dim fso As New System.IO.StreamWriter(path & gamepath & filestring, False, System.Text.Encoding.Default)
-                                                    fso.Write(writefile)
+                                                    fso.Write(Form4.TextBox1.Text)
                                                     fso.Close()
                                                 Else
                                                     MsgBox("Your server will not have a settings_default.scr and may not run!", MsgBoxStyle.OkOnly, "No settings_default.scr")
@@ -795,9 +786,8 @@ Public Class Form1
                                                     If nofile = MsgBoxResult.Yes Then
                                                         Form3.Show()
                                                         Form3.TextBox1.Text = "< Etnter Server settings and svars>"
-                                                        Dim writefile As String = Form3.TextBox1.Text
                                                         Dim fso As New System.IO.StreamWriter(path & gamepath & filestring, False, System.Text.Encoding.Default)
-                                                        fso.Write(writefile)
+                                                        fso.Write(Form3.TextBox1.Text)
                                                         fso.Close()
                                                     Else
                                                         MsgBox("Your server will not have a server.cfg and may not run!", MsgBoxStyle.OkOnly, "No server.cfg")
@@ -823,9 +813,8 @@ Public Class Form1
                                                         If nofile = MsgBoxResult.Yes Then
                                                             Form4.Show()
                                                             Form4.TextBox1.Text = "< Etnter Server settings and svars>"
-                                                            Dim writefile As String = Form4.TextBox1.Text
                                                             Dim fso As New System.IO.StreamWriter(path & gamepath & filestring, False, System.Text.Encoding.Default)
-                                                            fso.Write(writefile)
+                                                            fso.Write(Form4.TextBox1.Text)
                                                             fso.Close()
                                                         Else
                                                             MsgBox("Your server will not have a settings_default.scr and may not run!", MsgBoxStyle.OkOnly, "No settings_default.scr")
@@ -874,11 +863,10 @@ Public Class Form1
                     ' The same placeholder shown in Form2 is written to motd.txt on the lines
                     ' below, before any edit.
                     Form2.TextBox1.Text = "< Enter HTML for the motd here (Delete This Text) >"
-                    Dim writefile As String = Form2.TextBox1.Text
                     ' Overwrites with the system ANSI code page; StreamWriter throws if the game
                     ' folder does not exist.
                     Dim fso As New System.IO.StreamWriter(path & gamepath & filestring, False, System.Text.Encoding.Default)
-                    fso.Write(writefile)
+                    fso.Write(Form2.TextBox1.Text)
                     fso.Close()
                 Else
                     MsgBox("Your server will not have a motd!", MsgBoxStyle.OkOnly, "No motd")
@@ -902,9 +890,8 @@ Public Class Form1
                     If nofile = MsgBoxResult.Yes Then
                         Form2.Show()
                         Form2.TextBox1.Text = "< Enter HTML for the motd here (Delete This Text) >"
-                        Dim writefile As String = Form2.TextBox1.Text
                         Dim fso As New System.IO.StreamWriter(path & gamepath & filestring, False, System.Text.Encoding.Default)
-                        fso.Write(writefile)
+                        fso.Write(Form2.TextBox1.Text)
                         fso.Close()
                     Else
                         MsgBox("Your server will not have a motd!", MsgBoxStyle.OkOnly, "No motd")
@@ -928,9 +915,8 @@ Public Class Form1
                         If nofile = MsgBoxResult.Yes Then
                             Form2.Show()
                             Form2.TextBox1.Text = "< Enter HTML for the motd here (Delete This Text) >"
-                            Dim writefile As String = Form2.TextBox1.Text
                             Dim fso As New System.IO.StreamWriter(path & gamepath & filestring, False, System.Text.Encoding.Default)
-                            fso.Write(writefile)
+                            fso.Write(Form2.TextBox1.Text)
                             fso.Close()
                         Else
                             MsgBox("Your server will not have a motd!", MsgBoxStyle.OkOnly, "No motd")
@@ -960,9 +946,8 @@ Public Class Form1
                                 If nofile = MsgBoxResult.Yes Then
                                     Form2.Show()
                                     Form2.TextBox1.Text = "< Enter HTML for the motd here (Delete This Text) >"
-                                    Dim writefile As String = Form2.TextBox1.Text
                                     Dim fso As New System.IO.StreamWriter(path & gamepath & filestring, False, System.Text.Encoding.Default)
-                                    fso.Write(writefile)
+                                    fso.Write(Form2.TextBox1.Text)
                                     fso.Close()
                                 Else
                                     MsgBox("Your server will not have a motd!", MsgBoxStyle.OkOnly, "No motd")
@@ -993,9 +978,8 @@ Public Class Form1
                                         If nofile = MsgBoxResult.Yes Then
                                             Form2.Show()
                                             Form2.TextBox1.Text = "< Enter HTML for the motd here (Delete This Text) >"
-                                            Dim writefile As String = Form2.TextBox1.Text
                                             Dim fso As New System.IO.StreamWriter(path & gamepath & filestring, False, System.Text.Encoding.Default)
-                                            fso.Write(writefile)
+                                            fso.Write(Form2.TextBox1.Text)
                                             fso.Close()
                                         Else
                                             MsgBox("Your server will not have a motd!", MsgBoxStyle.OkOnly, "No motd")
@@ -1019,9 +1003,8 @@ Public Class Form1
                                             If nofile = MsgBoxResult.Yes Then
                                                 Form2.Show()
                                                 Form2.TextBox1.Text = "< Enter HTML for the motd here (Delete This Text) >"
-                                                Dim writefile As String = Form2.TextBox1.Text
                                                 Dim fso As New System.IO.StreamWriter(path & gamepath & filestring, False, System.Text.Encoding.Default)
-                                                fso.Write(writefile)
+                                                fso.Write(Form2.TextBox1.Text)
                                                 fso.Close()
                                             Else
                                                 MsgBox("Your server will not have a motd!", MsgBoxStyle.OkOnly, "No motd")
@@ -1045,9 +1028,8 @@ Public Class Form1
                                                 If nofile = MsgBoxResult.Yes Then
                                                     Form2.Show()
                                                     Form2.TextBox1.Text = "< Enter HTML for the motd here (Delete This Text) >"
-                                                    Dim writefile As String = Form2.TextBox1.Text
                                                     Dim fso As New System.IO.StreamWriter(path & gamepath & filestring, False, System.Text.Encoding.Default)
-                                                    fso.Write(writefile)
+                                                    fso.Write(Form2.TextBox1.Text)
                                                     fso.Close()
                                                 Else
                                                     MsgBox("Your server will not have a motd!", MsgBoxStyle.OkOnly, "No motd")
@@ -1071,9 +1053,8 @@ Public Class Form1
                                                     If nofile = MsgBoxResult.Yes Then
                                                         Form2.Show()
                                                         Form2.TextBox1.Text = "< Enter HTML for the motd here (Delete This Text) >"
-                                                        Dim writefile As String = Form2.TextBox1.Text
                                                         Dim fso As New System.IO.StreamWriter(path & gamepath & filestring, False, System.Text.Encoding.Default)
-                                                        fso.Write(writefile)
+                                                        fso.Write(Form2.TextBox1.Text)
                                                         fso.Close()
                                                     Else
                                                         MsgBox("Your server will not have a motd!", MsgBoxStyle.OkOnly, "No motd")
@@ -1097,9 +1078,8 @@ Public Class Form1
                                                         If nofile = MsgBoxResult.Yes Then
                                                             Form2.Show()
                                                             Form2.TextBox1.Text = "< Enter HTML for the motd here (Delete This Text) >"
-                                                            Dim writefile As String = Form2.TextBox1.Text
                                                             Dim fso As New System.IO.StreamWriter(path & gamepath & filestring, False, System.Text.Encoding.Default)
-                                                            fso.Write(writefile)
+                                                            fso.Write(Form2.TextBox1.Text)
                                                             fso.Close()
                                                         Else
                                                             MsgBox("Your server will not have a motd!", MsgBoxStyle.OkOnly, "No motd")
@@ -1165,11 +1145,10 @@ Public Class Form1
                     ' This placeholder becomes the content of the new mapcycle.txt on the lines
                     ' below.
                     Form5.TextBox1.Text = "< Enter map name to be used on the server (Delete This Text) >"
-                    Dim writefile As String = Form5.TextBox1.Text
                     ' Overwrites with the system ANSI code page; StreamWriter throws if the game
                     ' folder does not exist.
                     Dim fso As New System.IO.StreamWriter(path & gamepath & filestring, False, System.Text.Encoding.Default)
-                    fso.Write(writefile)
+                    fso.Write(Form5.TextBox1.Text)
                     fso.Close()
                 Else
                     MsgBox("Your server will not have a mapcycle!", MsgBoxStyle.OkOnly, "No mapcycle")
@@ -1193,9 +1172,8 @@ Public Class Form1
                     If nofile = MsgBoxResult.Yes Then
                         Form5.Show()
                         Form5.TextBox1.Text = "< Enter map name to be used on the server (Delete This Text) >"
-                        Dim writefile As String = Form5.TextBox1.Text
                         Dim fso As New System.IO.StreamWriter(path & gamepath & filestring, False, System.Text.Encoding.Default)
-                        fso.Write(writefile)
+                        fso.Write(Form5.TextBox1.Text)
                         fso.Close()
                     Else
                         MsgBox("Your server will not have a mapcycle!", MsgBoxStyle.OkOnly, "No mapcycle")
@@ -1219,9 +1197,8 @@ Public Class Form1
                         If nofile = MsgBoxResult.Yes Then
                             Form5.Show()
                             Form5.TextBox1.Text = "< Enter map name to be used on the server (Delete This Text) >"
-                            Dim writefile As String = Form5.TextBox1.Text
                             Dim fso As New System.IO.StreamWriter(path & gamepath & filestring, False, System.Text.Encoding.Default)
-                            fso.Write(writefile)
+                            fso.Write(Form5.TextBox1.Text)
                             fso.Close()
                         Else
                             MsgBox("Your server will not have a mapcycle!", MsgBoxStyle.OkOnly, "No mapcycle")
@@ -1251,9 +1228,8 @@ Public Class Form1
                                 If nofile = MsgBoxResult.Yes Then
                                     Form5.Show()
                                     Form5.TextBox1.Text = "< Enter map name to be used on the server (Delete This Text) >"
-                                    Dim writefile As String = Form5.TextBox1.Text
                                     Dim fso As New System.IO.StreamWriter(path & gamepath & filestring, False, System.Text.Encoding.Default)
-                                    fso.Write(writefile)
+                                    fso.Write(Form5.TextBox1.Text)
                                     fso.Close()
                                 Else
                                     MsgBox("Your server will not have a mapcycle!", MsgBoxStyle.OkOnly, "No mapcycle")
@@ -1277,9 +1253,8 @@ Public Class Form1
                                     If nofile = MsgBoxResult.Yes Then
                                         Form5.Show()
                                         Form5.TextBox1.Text = "< Enter map name to be used on the server (Delete This Text) >"
-                                        Dim writefile As String = Form5.TextBox1.Text
                                         Dim fso As New System.IO.StreamWriter(path & gamepath & filestring, False, System.Text.Encoding.Default)
-                                        fso.Write(writefile)
+                                        fso.Write(Form5.TextBox1.Text)
                                         fso.Close()
                                     Else
                                         MsgBox("Your server will not have a mapcycle!", MsgBoxStyle.OkOnly, "No mapcycle")
@@ -1303,9 +1278,8 @@ Public Class Form1
                                         If nofile = MsgBoxResult.Yes Then
                                             Form5.Show()
                                             Form5.TextBox1.Text = "< Enter map name to be used on the server (Delete This Text) >"
-                                            Dim writefile As String = Form5.TextBox1.Text
                                             Dim fso As New System.IO.StreamWriter(path & gamepath & filestring, False, System.Text.Encoding.Default)
-                                            fso.Write(writefile)
+                                            fso.Write(Form5.TextBox1.Text)
                                             fso.Close()
                                         Else
                                             MsgBox("Your server will not have a mapcycle!", MsgBoxStyle.OkOnly, "No mapcycle")
@@ -1329,9 +1303,8 @@ Public Class Form1
                                             If nofile = MsgBoxResult.Yes Then
                                                 Form5.Show()
                                                 Form5.TextBox1.Text = "< Enter map name to be used on the server (Delete This Text) >"
-                                                Dim writefile As String = Form5.TextBox1.Text
                                                 Dim fso As New System.IO.StreamWriter(path & gamepath & filestring, False, System.Text.Encoding.Default)
-                                                fso.Write(writefile)
+                                                fso.Write(Form5.TextBox1.Text)
                                                 fso.Close()
                                             Else
                                                 MsgBox("Your server will not have a mapcycle!", MsgBoxStyle.OkOnly, "No mapcycle")
@@ -1355,9 +1328,8 @@ Public Class Form1
                                                 If nofile = MsgBoxResult.Yes Then
                                                     Form5.Show()
                                                     Form5.TextBox1.Text = "< Enter map name to be used on the server (Delete This Text) >"
-                                                    Dim writefile As String = Form5.TextBox1.Text
                                                     Dim fso As New System.IO.StreamWriter(path & gamepath & filestring, False, System.Text.Encoding.Default)
-                                                    fso.Write(writefile)
+                                                    fso.Write(Form5.TextBox1.Text)
                                                     fso.Close()
                                                 Else
                                                     MsgBox("Your server will not have a mapcycle!", MsgBoxStyle.OkOnly, "No mapcycle")
@@ -1381,9 +1353,8 @@ Public Class Form1
                                                     If nofile = MsgBoxResult.Yes Then
                                                         Form5.Show()
                                                         Form5.TextBox1.Text = "< Enter map name to be used on the server (Delete This Text) >"
-                                                        Dim writefile As String = Form5.TextBox1.Text
                                                         Dim fso As New System.IO.StreamWriter(path & gamepath & filestring, False, System.Text.Encoding.Default)
-                                                        fso.Write(writefile)
+                                                        fso.Write(Form5.TextBox1.Text)
                                                         fso.Close()
                                                     Else
                                                         MsgBox("Your server will not have a mapcycle!", MsgBoxStyle.OkOnly, "No mapcycle")
@@ -1407,9 +1378,8 @@ Public Class Form1
                                                         If nofile = MsgBoxResult.Yes Then
                                                             Form5.Show()
                                                             Form5.TextBox1.Text = "< Enter map name to be used on the server (Delete This Text) >"
-                                                            Dim writefile As String = Form5.TextBox1.Text
                                                             Dim fso As New System.IO.StreamWriter(path & gamepath & filestring, False, System.Text.Encoding.Default)
-                                                            fso.Write(writefile)
+                                                            fso.Write(Form5.TextBox1.Text)
                                                             fso.Close()
                                                         Else
                                                             MsgBox("Your server will not have a mapcycle!", MsgBoxStyle.OkOnly, "No mapcycle")
