@@ -380,19 +380,13 @@ Public Class Form1
             ' SelectedItem holds the stripped map name added during game selection. List1.Text was
             ' already checked non-empty, so an item is selected here.
             themap = CStr(List1.SelectedItem)
-            Dim theplayers As String
-            Dim theport As String
-            Dim therate As String
-            theport = CStr(portset.Text)
-            therate = CStr(tickrate.Text)
-            theplayers = CStr(maxplayers.Text)
             ' Shell returns at once without waiting; its defaults start the process minimized with
             ' focus, so each click starts another server. Example: with ob "\orangebox", game
             ' "tf", map "ctf_2fort", 24 players, port 27015 and tickrate 66 this runs "<working
             ' directory>\orangebox\srcds.exe -console -game tf +map ctf_2fort -maxplayers 24 -port
             ' 27015 -tickrate 66 -autoupdate". When tickrate is left empty, "-tickrate" is still
             ' written with nothing after it.
-            Shell(Current & ob & "\srcds.exe -console -game " & game & " +map " & themap & " -maxplayers " & theplayers & " -port " & theport & " -tickrate " & therate & " -autoupdate")
+            Shell(Current & ob & "\srcds.exe -console -game " & game & " +map " & themap & " -maxplayers " & maxplayers.Text & " -port " & portset.Text & " -tickrate " & tickrate.Text & " -autoupdate")
         End If
     End Sub
     Private Sub ProgramDetailsToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ProgramDetailsToolStripMenuItem.Click
@@ -455,14 +449,8 @@ Public Class Form1
             Dim Current As String = My.Computer.FileSystem.CurrentDirectory
             Dim themap As String
             themap = CStr(List1.SelectedItem)
-            Dim theplayers As String
-            Dim theport As String
-            Dim therate As String
-            theport = CStr(portset.Text)
-            therate = CStr(tickrate.Text)
-            theplayers = CStr(maxplayers.Text)
             ' Same command line as start_Click, with the same empty-tickrate behaviour.
-            Shell(Current & ob & "\srcds.exe -console -game " & game & " +map " & themap & " -maxplayers " & theplayers & " -port " & theport & " -tickrate " & therate & " -autoupdate")
+            Shell(Current & ob & "\srcds.exe -console -game " & game & " +map " & themap & " -maxplayers " & maxplayers.Text & " -port " & portset.Text & " -tickrate " & tickrate.Text & " -autoupdate")
         End If
     End Sub
     ''' <summary>
