@@ -1098,15 +1098,11 @@ Public Class Form1
     ''' Process.Start with a web address hands it to the shell, which opens the default browser.
     ''' </summary>
     Private Sub ReportBugToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ReportBugToolStripMenuItem.Click
-        Dim red As String
-        red = "http://tracker.example/bugs/new"
-        System.Diagnostics.Process.Start(red)
+        System.Diagnostics.Process.Start("http://tracker.example/bugs/new")
     End Sub
 
     Private Sub SubmitFeedbackToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SubmitFeedbackToolStripMenuItem.Click
-        Dim feed As String
-        feed = "https://tracker.example/feedback/new"
-        System.Diagnostics.Process.Start(feed)
+        System.Diagnostics.Process.Start("https://tracker.example/feedback/new")
     End Sub
 
     ''' <summary>
@@ -1391,9 +1387,7 @@ Public Class Form1
     End Sub
 
     Private Sub MakeADonationToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MakeADonationToolStripMenuItem.Click
-        Dim donate As String
-        donate = "http://project.example/donate/"
-        System.Diagnostics.Process.Start(donate)
+        System.Diagnostics.Process.Start("http://project.example/donate/")
     End Sub
 
     ''' <summary>
@@ -1413,9 +1407,7 @@ Public Class Form1
     End Sub
 
     Private Sub HowToUseToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles HowToUseToolStripMenuItem.Click
-        Dim tutorial As String
-        tutorial = "http://project.example/tutorial/"
-        System.Diagnostics.Process.Start(tutorial)
+        System.Diagnostics.Process.Start("http://project.example/tutorial/")
     End Sub
 
 
